@@ -169,11 +169,13 @@ Public Class Form1Tests
                              <Funcionario><Nome>Eva</Nome><Sexo>Feminino</Sexo><Endereco><Cidade>Santos</Cidade></Endereco></Funcionario>
                          </Funcionarios>
         incompleto.Save(arquivo)
-        Assert.DoesNotContain("Davi", Clicar("btnElementoAtributo"))
-        Assert.Contains("Eva", form.Controls("txtXML").Text)
+        Dim mulheres = Clicar("btnElementoAtributo")
+        Assert.Contains("Eva", mulheres)
+        Assert.DoesNotContain("Davi", mulheres)
         form.Dispose()
-        Assert.DoesNotContain("Davi", Clicar("btnAcharElemento"))
-        Assert.Contains("Eva", form.Controls("txtXML").Text)
+        Dim santistas = Clicar("btnAcharElemento")
+        Assert.Contains("Eva", santistas)
+        Assert.DoesNotContain("Davi", santistas)
     End Sub
 
 End Class
