@@ -104,7 +104,7 @@ Public Class Form1
         Dim funciXML As XElement = XElement.Load("..\..\Funcionarios.xml")
 
         ' Ceps sort as text, not as numbers: "01200-200" comes before "11000-000". A missing Cep
-        ' becomes Nothing and sorts first.
+        ' becomes Nothing and sorts first, listed as an empty line.
         Dim CEPsFiltrados = From codigo In funciXML.Elements("Funcionario")
                             Select codigo, cep = CStr(codigo.Element("Endereco").Element("Cep"))
                             Order By cep
@@ -113,7 +113,7 @@ Public Class Form1
         txtXML.Text = "Lista ceps Ordenados " & vbNewLine
 
         For Each elemento As String In CEPsFiltrados
-            txtXML.Text = txtXML.Text & elemento.ToString & vbNewLine
+            txtXML.Text = txtXML.Text & elemento & vbNewLine
         Next
 
     End Sub

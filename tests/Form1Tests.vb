@@ -98,6 +98,13 @@ Public Class Form1Tests
     Public Sub OrdenarElementosListaOsCepsEmOrdem()
         Assert.Equal("Lista ceps Ordenados " & vbNewLine & "01200-200" & vbNewLine & "11060-000" & vbNewLine & "13000-000" & vbNewLine,
                      Clicar("btnOrdenarElementos"))
+        form.Dispose()
+        Dim semCep = <Funcionarios>
+                         <Funcionario><Endereco><Cep>11060-000</Cep></Endereco></Funcionario>
+                         <Funcionario><Endereco><Cidade>Santos</Cidade></Endereco></Funcionario>
+                     </Funcionarios>
+        semCep.Save(arquivo)
+        Assert.Equal("Lista ceps Ordenados " & vbNewLine & vbNewLine & "11060-000" & vbNewLine, Clicar("btnOrdenarElementos"))
     End Sub
 
     <Fact>
