@@ -98,13 +98,6 @@ Public Class Form1Tests
     Public Sub OrdenarElementosListaOsCepsEmOrdem()
         Assert.Equal("Lista ceps Ordenados " & vbNewLine & "01200-200" & vbNewLine & "11060-000" & vbNewLine & "13000-000" & vbNewLine,
                      Clicar("btnOrdenarElementos"))
-        form.Dispose()
-        Dim semCep = <Funcionarios>
-                         <Funcionario><Endereco><Cep>11060-000</Cep></Endereco></Funcionario>
-                         <Funcionario><Endereco><Cidade>Santos</Cidade></Endereco></Funcionario>
-                     </Funcionarios>
-        semCep.Save(arquivo)
-        Assert.Equal("Lista ceps Ordenados " & vbNewLine & vbNewLine & "11060-000" & vbNewLine, Clicar("btnOrdenarElementos"))
     End Sub
 
     <Fact>
@@ -168,9 +161,9 @@ Public Class Form1Tests
     End Sub
 
     ' The filters compare the child through its string conversion, so an employee without Sexo
-    ' or Cidade is skipped rather than throwing.
+    ' or Cidade is skipped rather than throwing; one without Cep is listed first as an empty line.
     <Fact>
-    Public Sub FiltrosPulamFuncionarioSemOFilho()
+    Public Sub FuncionarioSemOFilhoNaoQuebraFiltrosNemOrdem()
         Dim incompleto = <Funcionarios>
                              <Funcionario><Nome>Davi</Nome><Endereco><Cep>11060-000</Cep></Endereco></Funcionario>
                              <Funcionario><Nome>Eva</Nome><Sexo>Feminino</Sexo><Endereco><Cidade>Santos</Cidade></Endereco></Funcionario>
@@ -183,6 +176,8 @@ Public Class Form1Tests
         Dim santistas = Clicar("btnAcharElemento")
         Assert.Contains("Eva", santistas)
         Assert.DoesNotContain("Davi", santistas)
+        form.Dispose()
+        Assert.Equal("Lista ceps Ordenados " & vbNewLine & vbNewLine & "11060-000" & vbNewLine, Clicar("btnOrdenarElementos"))
     End Sub
 
 End Class
