@@ -87,9 +87,9 @@ Public Class Form1
 
         Dim funciXML As XElement = XElement.Load("..\..\Funcionarios.xml")
 
-        Dim funcisFiltrados = From endereco In funciXML.Elements("Funcionario")
-                              Where endereco.Element("Endereco").Element("Cidade") = "Santos"
-                              Select endereco
+        Dim funcisFiltrados = From funci In funciXML.Elements("Funcionario")
+                              Where funci.Element("Endereco").Element("Cidade") = "Santos"
+                              Select funci
 
         txtXML.Text = "Funcionarios que residem em Santos"
 
@@ -105,8 +105,8 @@ Public Class Form1
 
         ' Ceps sort as text, not as numbers: "01200-200" comes before "11000-000". A missing Cep
         ' becomes Nothing and sorts first, listed as an empty line.
-        Dim CEPsFiltrados = From codigo In funciXML.Elements("Funcionario")
-                            Select codigo, cep = CStr(codigo.Element("Endereco").Element("Cep"))
+        Dim CEPsFiltrados = From funci In funciXML.Elements("Funcionario")
+                            Select funci, cep = CStr(funci.Element("Endereco").Element("Cep"))
                             Order By cep
                             Select cep
 
@@ -150,9 +150,9 @@ Public Class Form1
 
         Dim funciXML As XElement = XElement.Load("..\..\Funcionarios.xml")
 
-        Dim funcisFiltrados = From endereco In funciXML.Elements("Funcionario")
-                              Where endereco.Element("Endereco").Element("Cep") = "01200-200"
-                              Select endereco
+        Dim funcisFiltrados = From funci In funciXML.Elements("Funcionario")
+                              Where funci.Element("Endereco").Element("Cep") = "01200-200"
+                              Select funci
 
         ' Count runs the query once and the loop runs it again, so the tree is scanned twice.
         txtXML.Text = "Numero de endereços localizados : " & funcisFiltrados.Count & vbNewLine
