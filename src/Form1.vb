@@ -198,11 +198,11 @@ Public Class Form1
         Dim funciXML As XElement = XElement.Load("..\..\Funcionarios.xml")
 
         ' ToList takes a snapshot so the loop does not enumerate a tree it is changing.
-        Dim empresas = funciXML.Elements("Funcionario").Elements("Endereco").Elements("Pais").ToList
-        For Each empresa In empresas
+        Dim paises = funciXML.Elements("Funcionario").Elements("Endereco").Elements("Pais").ToList
+        For Each pais In paises
 
             ' ReplaceNodes discards every child node of Pais, not just its text.
-            empresa.ReplaceNodes("República Federativa do Brasil")
+            pais.ReplaceNodes("República Federativa do Brasil")
 
         Next
 
@@ -213,10 +213,10 @@ Public Class Form1
 
     Private Sub btnRemoverAtributo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoverAtributo.Click
         Dim funciXML As XElement = XElement.Load("..\..\Funcionarios.xml")
-        Dim empresas = funciXML.Elements("Funcionario").Elements("Fone").ToList
-        For Each empresa In empresas
+        Dim fones = funciXML.Elements("Funcionario").Elements("Fone").ToList
+        For Each fone In fones
             ' This drops every attribute on each Fone, not only Tipo.
-            empresa.RemoveAttributes()
+            fone.RemoveAttributes()
         Next
 
         txtXML.Text = txtXML.Text & funciXML.ToString
@@ -226,12 +226,12 @@ Public Class Form1
 
         Dim funciXML As XElement = XElement.Load("..\..\Funcionarios.xml")
 
-        Dim empresas = funciXML.Elements("Funcionario").ToList
-        For Each empresa In empresas
+        Dim funcionarios = funciXML.Elements("Funcionario").ToList
+        For Each funci In funcionarios
 
             ' Setting the value to Nothing removes the Endereco child. It does nothing when the
             ' child is absent.
-            empresa.SetElementValue("Endereco", Nothing)
+            funci.SetElementValue("Endereco", Nothing)
 
         Next
 
@@ -243,11 +243,11 @@ Public Class Form1
 
         Dim funciXML As XElement = XElement.Load("..\..\Funcionarios.xml")
 
-        Dim empresas = funciXML.Descendants("Funcionario")
+        Dim funcionarios = funciXML.Descendants("Funcionario")
         ' Descendants returns elements in document order at any depth, so this removes the last
         ' two. With fewer present it removes what exists. Remove copies the sequence before
         ' deleting.
-        empresas.Reverse.Take(2).Remove()
+        funcionarios.Reverse.Take(2).Remove()
 
         txtXML.Text = txtXML.Text & funciXML.ToString
 
